@@ -1,0 +1,145 @@
+Imports System.Drawing.Imaging
+Imports System.Drawing.Drawing2D
+Imports System.IO
+Module FuncModule
+    Public imagename As String
+    Public myunit As GraphicsUnit = GraphicsUnit.Pixel
+    Public rsize As Boolean = False
+    Public mySelectedExtension As String = "jpg"
+
+    Public Function ReSizeImage(ByVal myimage As Image, ByVal mywidth As Integer, ByVal myhieght As Integer) As Object
+        Dim bmp As New Bitmap(myimage)
+        Dim grph As Graphics
+        Dim wid As Integer
+        Dim img As Bitmap
+        Dim results As Object = Nothing
+
+        wid = mywidth
+        Dim hgt As Integer
+        hgt = myhieght
+        img = New Bitmap(wid, hgt)
+
+        grph = Graphics.FromImage(img)
+
+        grph.InterpolationMode = InterpolationMode.HighQualityBicubic
+
+        ' Stretches the full source into wid by hgt; the aspect ratio is not preserved.
+        grph.DrawImage(bmp, New Rectangle(0, 0, wid, hgt), New Rectangle(0, 0, bmp.Width, bmp.Height), GraphicsUnit.Pixel)
+        results = img
+        Return results
+    End Function
+
+    Public Function SavePhoto(ByVal dest As String, ByVal w As Integer, ByVal h As Integer, ByVal img As Image) As Boolean
+        Dim res As Boolean = False
+        Try
+            Dim bmpSaveToBMP As Boolean = False
+            Dim saveToJPG As Boolean = False
+            Dim saveToGIF As Boolean = False
+            Dim saveToICO As Boolean = False
+            Dim saveToEMF As Boolean = False
+            Dim saveToWMF As Boolean = False
+            Dim saveToPNG As Boolean = False
+            Dim saveToTIFF As Boolean = False
+            Dim saveToExif As Boolean = False
+
+            ' Non-numeric combo text makes CInt throw; the Catch below swallows it and nothing is
+            ' saved.
+            Dim mycompre As Integer = CInt(Form1.jpgQualityComboBox.Text)
+
+            Dim mimg As Image = img
+            ' 24bpp has no alpha channel, so transparency in the source is not kept.
+            Dim thumb As New Bitmap(w, h, PixelFormat.Format24bppRgb)
+            ' Sets DPI metadata only; the pixel size stays w by h.
+            thumb.SetResolution(72, 72)
+
+            ' Copy the old image to the new (thumb)
+            Dim entry1 As New Rectangle(0, 0, w, thumb.Height)
+
+            Dim g As Graphics = Graphics.FromImage(thumb)
+
+            g.SmoothingMode = SmoothingMode.AntiAlias
+            g.CompositingQuality = CompositingQuality.HighQuality
+            g.InterpolationMode = InterpolationMode.HighQualityBicubic
+            g.CompositingMode = CompositingMode.SourceOver
+
+            ' The whole source is stretched to w by h with no aspect check, so 4000x3000 drawn at
+            ' 800x800 is distorted.
+            g.DrawImage(mimg, entry1, 0, 0, mimg.Width, mimg.Height, myunit)
+
+            Dim encoders As ImageCodecInfo() = ImageCodecInfo.GetImageEncoders()
+            Dim encoderArray As ImageCodecInfo() = ImageCodecInfo.GetImageEncoders()
+
+            Dim jgpEncoder As ImageCodecInfo = Nothing
+            Dim myqu As Integer = 0
+            Dim VQUALITY As Encoder
+
+            Dim vfileformat = dest
+            ' With no dot, LastIndexOf gives -1, so the whole lower-cased path is taken, e.g.
+            ' "photo" stays "photo".
+            vfileformat = vfileformat.Substring(vfileformat.LastIndexOf(".") + 1).ToLower
+            Select Case vfileformat
+                Case "bmp"
+                    bmpSaveToBMP = True
+
+                Case "jpg", "jpeg"
+                    saveToJPG = True
+                Case "gif"
+                    saveToGIF = True
+                Case "ico"
+                    saveToICO = True
+                Case "emf"
+                    saveToEMF = True
+                Case "wmf"
+                    saveToWMF = True
+                Case "png"
+                    saveToPNG = True
+                Case "tif", "tiff"
+                    saveToTIFF = True
+                Case "exif"
+                    saveToExif = True
+            End Select
+
+            For myqu = 0 To encoderArray.Length - 1
+                ' If no encoder reports "JPEG", jgpEncoder stays Nothing and Save throws into the
+                ' empty Catch.
+                If encoderArray(myqu).FormatDescription.Equals("JPEG") Then
+                    jgpEncoder = encoderArray(myqu)
+                    Exit For
+                End If
+            Next
+
+            VQUALITY = Encoder.Quality
+
+            ' Save the thumbnail to the new path
+            Dim ep As New EncoderParameters(1)
+            ep.Param(0) = New EncoderParameter(VQUALITY, CLng(mycompre))
+            ' The output is always JPEG-encoded, whatever extension dest has, so a ".png" path
+            ' still gets JPEG bytes.
+            thumb.Save(dest, jgpEncoder, ep)
+
+        Catch ex As Exception
+
+        End Try
+        Return res
+    End Function
+
+    Public Function CheckFileType(ByVal fileName As String) As Boolean
+        ' The comparison is case-insensitive, so ".JPG" passes; ".tif" and other types are
+        ' rejected.
+        Select Case Path.GetExtension(fileName).ToLower()
+            Case ".gif"
+                Return True
+            Case ".png"
+                Return True
+            Case ".jpg"
+                Return True
+            Case ".jpeg"
+                Return True
+            Case ".bmp"
+                Return True
+            Case Else
+                Return False
+        End Select
+    End Function
+
+End Module
