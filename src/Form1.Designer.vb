@@ -436,7 +436,7 @@ Partial Class Form1
         '
         'PictureBox1
         '
-        Me.PictureBox1.Image = My.Resources.Resources.osimple216x216
+        Me.PictureBox1.Image = My.Resources.Resources.cymerel216x216
         Me.PictureBox1.Location = New System.Drawing.Point(3, 418)
         Me.PictureBox1.Name = "PictureBox1"
         Me.PictureBox1.Size = New System.Drawing.Size(156, 129)
