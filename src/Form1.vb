@@ -134,9 +134,9 @@ Public Class Form1
                 ' With the original size chosen, the image's own dimensions are passed. Otherwise
                 ' the text box values are used, which default to 250 by 250.
                 If rsize = False Then
-                    SavePhoto(myb & "\" & myimgsave, bb.Width, bb.Height, bb)
+                    SavePhoto(Path.Combine(myb, myimgsave), bb.Width, bb.Height, bb)
                 Else
-                    SavePhoto(myb & "\" & myimgsave, CInt(Me.wTextBox.Text), CInt(Me.hTextBox.Text), bb)
+                    SavePhoto(Path.Combine(myb, myimgsave), CInt(Me.wTextBox.Text), CInt(Me.hTextBox.Text), bb)
                 End If
 
                 bmp.Dispose()
@@ -321,9 +321,9 @@ Public Class Form1
                 End Using
                 Application.DoEvents()
                 If rsize = False Then
-                    SavePhoto(myb & "\" & myimgsave, bb.Width, bb.Height, bb)
+                    SavePhoto(Path.Combine(myb, myimgsave), bb.Width, bb.Height, bb)
                 Else
-                    SavePhoto(myb & "\" & myimgsave, CInt(Me.wTextBox.Text), CInt(Me.hTextBox.Text), bb)
+                    SavePhoto(Path.Combine(myb, myimgsave), CInt(Me.wTextBox.Text), CInt(Me.hTextBox.Text), bb)
                 End If
 
                 bmp.Dispose()
