@@ -30,4 +30,18 @@ Public Class StartTests
                    End Sub)
     End Sub
 
+    <Fact>
+    Public Sub HelpFileHasItsPdfBesideTheProgram()
+        OnUiThread(Sub()
+                       ' The program's folder, where Application.StartupPath points when it runs (CodeBase is
+                       ' where the test runner found SydeVio.exe, before copying it).
+                       Dim program = New Uri(GetType(SydeVio.Form1).Assembly.CodeBase).LocalPath
+                       Dim help = Path.Combine(Path.GetDirectoryName(program), "help.pdf")
+                       Assert.StartsWith("%PDF", File.ReadAllText(help))
+                       ' Mono can't hand the PDF to a viewer here: the handler shows the error's message.
+                       Answer("OK")
+                       MainWindow().HelpFileToolStripMenuItem.PerformClick()
+                   End Sub)
+    End Sub
+
 End Class
