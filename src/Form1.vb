@@ -30,9 +30,9 @@ Public Class Form1
     ''' </summary>
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         On Error Resume Next
+        Me.OpenFileDialog1.Filter = "JPG Files (*.jpg)|*.jpg|GIF files (*.gif)|*.gif|BMP files (*.bmp)|*.bmp|PNG files (*.png)|*.png|All files (*.*)|*.*"
+        Me.OpenFileDialog1.InitialDirectory = Application.StartupPath
         If (Me.OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK) Then
-            Me.OpenFileDialog1.Filter = "JPG Files (*.jpg)|*.jpg|GIF files (*.gif)|*.gif|BMP files (*.bmp)|*.bmp|PNG files (*.png)|*.png|All files (*.*)|*.*"
-            Me.OpenFileDialog1.InitialDirectory = Application.StartupPath
             ' Clearing first means a second load replaces the list rather than adding to it.
             Me.ListBox1.Items.Clear()
             Dim i As Integer
@@ -63,11 +63,11 @@ Public Class Form1
     Private Sub UnitsComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UnitsComboBox.SelectedIndexChanged
         On Error Resume Next
         ' Only the three item names change myunit. Any other text leaves it as it was.
-        If UnitsComboBox.SelectedText = "Pixel" Then
+        If UnitsComboBox.SelectedItem = "Pixel" Then
             myunit = Drawing.GraphicsUnit.Pixel
-        ElseIf UnitsComboBox.SelectedText = "Inch" Then
+        ElseIf UnitsComboBox.SelectedItem = "Inch" Then
             myunit = Drawing.GraphicsUnit.Inch
-        ElseIf UnitsComboBox.SelectedText = "Millimeter" Then
+        ElseIf UnitsComboBox.SelectedItem = "Millimeter" Then
             myunit = Drawing.GraphicsUnit.Millimeter
         End If
     End Sub
@@ -93,9 +93,9 @@ Public Class Form1
 
         End If
 
-        ' Any exception in the loop lands in the empty Catch. This includes an unreadable image in
-        ' Image.FromFile or non-numeric width or height text in CInt. The batch then stops with no
-        ' message, and the bar keeps its partial value.
+        ' Any exception in the loop lands in the Catch. This includes an unreadable image in
+        ' Image.FromFile or non-numeric width or height text in CInt. The batch then stops with the
+        ' error's message, and the bar keeps its partial value.
         Try
 
             If myb = "" Then
@@ -140,6 +140,7 @@ Public Class Form1
                 End If
 
                 bmp.Dispose()
+                bb.Dispose()
                 Me.PB1.PerformStep()
                 Application.DoEvents()
             Next
@@ -147,7 +148,7 @@ Public Class Form1
             ' The bar stays visible after reset and is hidden again only on restart.
             Me.PB1.Value = 0
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
 
     End Sub
@@ -237,9 +238,9 @@ Public Class Form1
     ''' </summary>
     Private Sub LoadImagesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoadImagesToolStripMenuItem.Click
         On Error Resume Next
+        Me.OpenFileDialog1.Filter = "JPG Files (*.jpg)|*.jpg|GIF files (*.gif)|*.gif|BMP files (*.bmp)|*.bmp|PNG files (*.png)|*.png|All files (*.*)|*.*"
+        Me.OpenFileDialog1.InitialDirectory = Application.StartupPath
         If (Me.OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK) Then
-            Me.OpenFileDialog1.Filter = "JPG Files (*.jpg)|*.jpg|GIF files (*.gif)|*.gif|BMP files (*.bmp)|*.bmp|PNG files (*.png)|*.png|All files (*.*)|*.*"
-            Me.OpenFileDialog1.InitialDirectory = Application.StartupPath
             Me.ListBox1.Items.Clear()
             Dim i As Integer
             For i = 0 To (OpenFileDialog1.FileNames.Count - 1)
@@ -327,13 +328,14 @@ Public Class Form1
                 End If
 
                 bmp.Dispose()
+                bb.Dispose()
                 Me.PB1.PerformStep()
                 Application.DoEvents()
             Next
             MsgBox("Done!", MsgBoxStyle.Information)
             Me.PB1.Value = 0
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 End Class

@@ -25,6 +25,8 @@ Module FuncModule
 
         ' Stretches the full source into wid by hgt; the aspect ratio is not preserved.
         grph.DrawImage(bmp, New Rectangle(0, 0, wid, hgt), New Rectangle(0, 0, bmp.Width, bmp.Height), GraphicsUnit.Pixel)
+        grph.Dispose()
+        bmp.Dispose()
         results = img
         Return results
     End Function
@@ -42,8 +44,8 @@ Module FuncModule
             Dim saveToTIFF As Boolean = False
             Dim saveToExif As Boolean = False
 
-            ' Non-numeric combo text makes CInt throw; the Catch below swallows it and nothing is
-            ' saved.
+            ' Non-numeric combo text makes CInt throw; the Catch below shows its message and nothing
+            ' is saved.
             Dim mycompre As Integer = CInt(Form1.jpgQualityComboBox.Text)
 
             Dim mimg As Image = img
@@ -65,6 +67,7 @@ Module FuncModule
             ' The whole source is stretched to w by h with no aspect check, so 4000x3000 drawn at
             ' 800x800 is distorted.
             g.DrawImage(mimg, entry1, 0, 0, mimg.Width, mimg.Height, myunit)
+            g.Dispose()
 
             Dim encoders As ImageCodecInfo() = ImageCodecInfo.GetImageEncoders()
             Dim encoderArray As ImageCodecInfo() = ImageCodecInfo.GetImageEncoders()
@@ -100,8 +103,8 @@ Module FuncModule
             End Select
 
             For myqu = 0 To encoderArray.Length - 1
-                ' If no encoder reports "JPEG", jgpEncoder stays Nothing and Save throws into the
-                ' empty Catch.
+                ' If no encoder reports "JPEG", jgpEncoder stays Nothing and a JPEG Save throws into
+                ' the Catch.
                 If encoderArray(myqu).FormatDescription.Equals("JPEG") Then
                     jgpEncoder = encoderArray(myqu)
                     Exit For
@@ -113,12 +116,24 @@ Module FuncModule
             ' Save the thumbnail to the new path
             Dim ep As New EncoderParameters(1)
             ep.Param(0) = New EncoderParameter(VQUALITY, CLng(mycompre))
-            ' The output is always JPEG-encoded, whatever extension dest has, so a ".png" path
-            ' still gets JPEG bytes.
-            thumb.Save(dest, jgpEncoder, ep)
+            ' A bmp, gif, png or tiff extension gets its own format; any other is JPEG-encoded at the
+            ' chosen quality.
+            If bmpSaveToBMP Then
+                thumb.Save(dest, ImageFormat.Bmp)
+            ElseIf saveToGIF Then
+                thumb.Save(dest, ImageFormat.Gif)
+            ElseIf saveToPNG Then
+                thumb.Save(dest, ImageFormat.Png)
+            ElseIf saveToTIFF Then
+                thumb.Save(dest, ImageFormat.Tiff)
+            Else
+                thumb.Save(dest, jgpEncoder, ep)
+            End If
+            thumb.Dispose()
+            res = True
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
         Return res
     End Function

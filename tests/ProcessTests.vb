@@ -1,15 +1,15 @@
 Public Class ProcessTests
 
-    ''' <summary>Asserts that file holds a JPEG of the given size.</summary>
-    Private Sub AssertJpeg(file As String, width As Integer, height As Integer)
+    ''' <summary>Asserts that file holds an image of the given format and size.</summary>
+    Private Sub AssertSaved(file As String, format As ImageFormat, width As Integer, height As Integer)
         Using saved = Image.FromFile(file)
-            Assert.Equal(ImageFormat.Jpeg.Guid, saved.RawFormat.Guid)
+            Assert.Equal(format.Guid, saved.RawFormat.Guid)
             Assert.Equal(New Size(width, height), saved.Size)
         End Using
     End Sub
 
     <Fact>
-    Public Sub ProcessBatchSavesEachImageIntoTheFolderJpegEncodedAtItsOwnSize()
+    Public Sub ProcessBatchSavesEachImageIntoTheFolderInItsNamesFormatAtItsOwnSize()
         OnUiThread(Sub()
                        Dim source = NewFolder(), saved = NewFolder()
                        Dim window = MainWindow()
@@ -19,8 +19,8 @@ Public Class ProcessTests
                        Dim messages = Answer("OK")
                        window.Button6.PerformClick()
                        Assert.Equal({"Done!"}, messages)
-                       AssertJpeg(Path.Combine(saved, "a.png"), 30, 20)
-                       AssertJpeg(Path.Combine(saved, "b.jpg"), 16, 40)
+                       AssertSaved(Path.Combine(saved, "a.png"), ImageFormat.Png, 30, 20)
+                       AssertSaved(Path.Combine(saved, "b.jpg"), ImageFormat.Jpeg, 16, 40)
                    End Sub)
     End Sub
 
@@ -34,7 +34,7 @@ Public Class ProcessTests
                        Dim messages = Answer("OK")
                        window.ProcessImagesToolStripMenuItem.PerformClick()
                        Assert.Equal({"Done!"}, messages)
-                       AssertJpeg(Path.Combine(saved, "a.png"), 30, 20)
+                       AssertSaved(Path.Combine(saved, "a.png"), ImageFormat.Png, 30, 20)
                    End Sub)
     End Sub
 
@@ -50,7 +50,7 @@ Public Class ProcessTests
                        window.hTextBox.Text = "10"
                        Answer("OK")
                        window.Button6.PerformClick()
-                       AssertJpeg(Path.Combine(saved, "a.png"), 20, 10)
+                       AssertSaved(Path.Combine(saved, "a.png"), ImageFormat.Png, 20, 10)
                    End Sub)
     End Sub
 
@@ -59,21 +59,21 @@ Public Class ProcessTests
         OnUiThread(Sub()
                        Dim source = NewFolder(), low = NewFolder(), high = NewFolder()
                        Dim window = MainWindow()
-                       window.ListBox1.Items.Add(MakeImage(source, "a.png", 64, 64))
+                       window.ListBox1.Items.Add(MakeImage(source, "a.jpg", 64, 64))
                        For Each run In {(low, "20"), (high, "90")}
                            window.locationLabel.Text = run.Item1
                            window.jpgQualityComboBox.SelectedItem = run.Item2
                            Answer("OK")
                            window.Button6.PerformClick()
                        Next
-                       Assert.True(New FileInfo(Path.Combine(low, "a.png")).Length < New FileInfo(Path.Combine(high, "a.png")).Length)
+                       Assert.True(New FileInfo(Path.Combine(low, "a.jpg")).Length < New FileInfo(Path.Combine(high, "a.jpg")).Length)
                    End Sub)
     End Sub
 
     <Fact>
-    Public Sub ProcessingStopsWithoutASaveLocationAndAtAnUnreadableFile()
+    Public Sub ProcessingStopsWithoutASaveLocationAndAtAnUnreadableFileWithItsError()
         OnUiThread(Sub()
-                       Dim source = NewFolder(), saved = NewFolder()
+                       Dim source = NewFolder()
                        Dim window = MainWindow()
                        window.ListBox1.Items.Add(MakeImage(source, "a.png", 8, 8))
                        Dim messages = Answer("OK")
@@ -84,11 +84,23 @@ Public Class ProcessTests
                        File.WriteAllText(Path.Combine(source, "x.png"), "not an image")
                        window.ListBox1.Items.Add(Path.Combine(source, "x.png"))
                        window.ListBox1.Items.Add(MakeImage(source, "c.png", 8, 8))
-                       window.locationLabel.Text = saved
-                       messages = Answer("OK")
-                       window.Button6.PerformClick()
-                       Assert.Empty(messages)
-                       Assert.Equal({"a.png"}, Directory.GetFiles(saved).Select(AddressOf Path.GetFileName))
+                       For Each process As Action In {Sub() window.Button6.PerformClick(), Sub() window.ProcessImagesToolStripMenuItem.PerformClick()}
+                           Dim saved = NewFolder()
+                           window.locationLabel.Text = saved
+                           messages = Answer("OK")
+                           process()
+                           Assert.NotEqual("Done!", Assert.Single(messages))
+                           Assert.Equal({"a.png"}, Directory.GetFiles(saved).Select(AddressOf Path.GetFileName))
+                       Next
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SavePhotoReportsASuccessfulSave()
+        OnUiThread(Sub()
+                       Using picture As New Bitmap(4, 4)
+                           Assert.True(SydeVio.SavePhoto(Path.Combine(NewFolder(), "a.jpg"), 4, 4, picture))
+                       End Using
                    End Sub)
     End Sub
 

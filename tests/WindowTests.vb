@@ -11,17 +11,15 @@ Public Class WindowTests
                        Dim a = MakeImage(folder, "a.png", 4, 4), b = MakeImage(folder, "b.png", 4, 4)
                        Dim window = MainWindow()
                        window.ListBox1.Items.Add("kept.png")
-                       window.OpenFileDialog1.InitialDirectory = folder
                        WhenBoxOpens(Sub(box) box.CancelButton.PerformClick())
                        window.Button5.PerformClick()
                        Assert.Equal({"kept.png"}, Listed(window))
 
-                       PickFiles("""a.png"" ""b.png""")
+                       PickFiles($"""{a}"" ""{b}""")
                        window.Button5.PerformClick()
                        Assert.Equal({a, b}, Listed(window))
 
-                       window.OpenFileDialog1.InitialDirectory = folder
-                       PickFiles("""b.png""")
+                       PickFiles($"""{b}""")
                        window.LoadImagesToolStripMenuItem.PerformClick()
                        Assert.Equal({b}, Listed(window))
                    End Sub)
