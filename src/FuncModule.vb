@@ -7,28 +7,22 @@ Module FuncModule
     Public rsize As Boolean = False
     Public mySelectedExtension As String = "jpg"
 
-    Public Function ReSizeImage(ByVal myimage As Image, ByVal mywidth As Integer, ByVal myhieght As Integer) As Object
+    Public Function ReSizeImage(ByVal myimage As Image, ByVal mywidth As Integer, ByVal myheight As Integer) As Object
         Dim bmp As New Bitmap(myimage)
         Dim grph As Graphics
-        Dim wid As Integer
         Dim img As Bitmap
-        Dim results As Object = Nothing
 
-        wid = mywidth
-        Dim hgt As Integer
-        hgt = myhieght
-        img = New Bitmap(wid, hgt)
+        img = New Bitmap(mywidth, myheight)
 
         grph = Graphics.FromImage(img)
 
         grph.InterpolationMode = InterpolationMode.HighQualityBicubic
 
-        ' Stretches the full source into wid by hgt; the aspect ratio is not preserved.
-        grph.DrawImage(bmp, New Rectangle(0, 0, wid, hgt), New Rectangle(0, 0, bmp.Width, bmp.Height), GraphicsUnit.Pixel)
+        ' Stretches the full source into mywidth by myheight; the aspect ratio is not preserved.
+        grph.DrawImage(bmp, New Rectangle(0, 0, mywidth, myheight), New Rectangle(0, 0, bmp.Width, bmp.Height), GraphicsUnit.Pixel)
         grph.Dispose()
         bmp.Dispose()
-        results = img
-        Return results
+        Return img
     End Function
 
     Public Function SavePhoto(ByVal dest As String, ByVal w As Integer, ByVal h As Integer, ByVal img As Image) As Boolean
