@@ -28,7 +28,7 @@ Module FuncModule
     Public Function SavePhoto(ByVal dest As String, ByVal w As Integer, ByVal h As Integer, ByVal img As Image) As Boolean
         Dim res As Boolean = False
         Try
-            Dim bmpSaveToBMP As Boolean = False
+            Dim saveToBMP As Boolean = False
             Dim saveToJPG As Boolean = False
             Dim saveToGIF As Boolean = False
             Dim saveToICO As Boolean = False
@@ -40,16 +40,15 @@ Module FuncModule
 
             ' Non-numeric combo text makes CInt throw; the Catch below shows its message and nothing
             ' is saved.
-            Dim mycompre As Integer = CInt(Form1.jpgQualityComboBox.Text)
+            Dim myquality As Integer = CInt(Form1.jpgQualityComboBox.Text)
 
-            Dim mimg As Image = img
             ' 24bpp has no alpha channel, so transparency in the source is not kept.
             Dim thumb As New Bitmap(w, h, PixelFormat.Format24bppRgb)
             ' Sets DPI metadata only; the pixel size stays w by h.
             thumb.SetResolution(72, 72)
 
             ' Copy the old image to the new (thumb)
-            Dim entry1 As New Rectangle(0, 0, w, thumb.Height)
+            Dim destRect As New Rectangle(0, 0, w, thumb.Height)
 
             Dim g As Graphics = Graphics.FromImage(thumb)
 
@@ -60,15 +59,13 @@ Module FuncModule
 
             ' The whole source is stretched to w by h with no aspect check, so 4000x3000 drawn at
             ' 800x800 is distorted.
-            g.DrawImage(mimg, entry1, 0, 0, mimg.Width, mimg.Height, myunit)
+            g.DrawImage(img, destRect, 0, 0, img.Width, img.Height, myunit)
             g.Dispose()
 
-            Dim encoders As ImageCodecInfo() = ImageCodecInfo.GetImageEncoders()
             Dim encoderArray As ImageCodecInfo() = ImageCodecInfo.GetImageEncoders()
 
             Dim jgpEncoder As ImageCodecInfo = Nothing
-            Dim myqu As Integer = 0
-            Dim VQUALITY As Encoder
+            Dim i As Integer = 0
 
             Dim vfileformat = dest
             ' With no dot, LastIndexOf gives -1, so the whole lower-cased path is taken, e.g.
@@ -76,7 +73,7 @@ Module FuncModule
             vfileformat = vfileformat.Substring(vfileformat.LastIndexOf(".") + 1).ToLower
             Select Case vfileformat
                 Case "bmp"
-                    bmpSaveToBMP = True
+                    saveToBMP = True
 
                 Case "jpg", "jpeg"
                     saveToJPG = True
@@ -96,23 +93,21 @@ Module FuncModule
                     saveToExif = True
             End Select
 
-            For myqu = 0 To encoderArray.Length - 1
+            For i = 0 To encoderArray.Length - 1
                 ' If no encoder reports "JPEG", jgpEncoder stays Nothing and a JPEG Save throws into
                 ' the Catch.
-                If encoderArray(myqu).FormatDescription.Equals("JPEG") Then
-                    jgpEncoder = encoderArray(myqu)
+                If encoderArray(i).FormatDescription.Equals("JPEG") Then
+                    jgpEncoder = encoderArray(i)
                     Exit For
                 End If
             Next
 
-            VQUALITY = Encoder.Quality
-
             ' Save the thumbnail to the new path
             Dim ep As New EncoderParameters(1)
-            ep.Param(0) = New EncoderParameter(VQUALITY, CLng(mycompre))
+            ep.Param(0) = New EncoderParameter(Encoder.Quality, CLng(myquality))
             ' A bmp, gif, png or tiff extension gets its own format; any other is JPEG-encoded at the
             ' chosen quality.
-            If bmpSaveToBMP Then
+            If saveToBMP Then
                 thumb.Save(dest, ImageFormat.Bmp)
             ElseIf saveToGIF Then
                 thumb.Save(dest, ImageFormat.Gif)
