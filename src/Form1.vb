@@ -77,9 +77,9 @@ Public Class Form1
     ''' </summary>
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
 
-        Dim aa As Integer = 0
-        Dim bb As Image
-        Dim myb As String = Me.locationLabel.Text
+        Dim i As Integer = 0
+        Dim sourceImage As Image
+        Dim saveFolder As String = Me.locationLabel.Text
         Me.PB1.Visible = True
         ' The bar counts files. For 4 files, Maximum is 4 and each PerformStep adds 1. With an
         ' empty list the loop does not run, but "Done!" is still shown.
@@ -98,30 +98,30 @@ Public Class Form1
         ' error's message, and the bar keeps its partial value.
         Try
 
-            If myb = "" Then
+            If saveFolder = "" Then
                 MsgBox("Please select location to save files", MsgBoxStyle.Critical)
                 Exit Sub
             End If
-            For aa = 0 To Me.ListBox1.Items.Count - 1
+            For i = 0 To Me.ListBox1.Items.Count - 1
                 ' DoEvents lets the form repaint and handle input while this runs on the UI
                 ' thread.
                 Application.DoEvents()
                 Me.Activate()
                 Dim myimgsave As String = Nothing
                 ' Items are the path strings added by the load handlers, converted here to String.
-                Dim imgtoload As String = Me.ListBox1.Items.Item(aa)
+                Dim imgtoload As String = Me.ListBox1.Items.Item(i)
                 ' Only the file name is kept. Two sources with the same name in different folders
                 ' map to the same output path.
                 myimgsave = Path.GetFileName(imgtoload)
-                bb = Image.FromFile(imgtoload)
-                Dim myw As Integer = bb.Width
-                Dim myh As Integer = bb.Height
+                sourceImage = Image.FromFile(imgtoload)
+                Dim myw As Integer = sourceImage.Width
+                Dim myh As Integer = sourceImage.Height
 
                 Dim bmp As New Bitmap(myw, myh, Imaging.PixelFormat.Format24bppRgb)
                 bmp.SetResolution(72, 72)
 
                 Using g As Graphics = Graphics.FromImage(bmp)
-                    g.DrawImage(bb, 0, 0, myw, myh)
+                    g.DrawImage(sourceImage, 0, 0, myw, myh)
                     g.Clear(Color.White)
                     g.InterpolationMode = InterpolationMode.HighQualityBicubic
                     g.SmoothingMode = SmoothingMode.AntiAlias
@@ -134,13 +134,13 @@ Public Class Form1
                 ' With the original size chosen, the image's own dimensions are passed. Otherwise
                 ' the text box values are used, which default to 250 by 250.
                 If rsize = False Then
-                    SavePhoto(Path.Combine(myb, myimgsave), bb.Width, bb.Height, bb)
+                    SavePhoto(Path.Combine(saveFolder, myimgsave), sourceImage.Width, sourceImage.Height, sourceImage)
                 Else
-                    SavePhoto(Path.Combine(myb, myimgsave), CInt(Me.wTextBox.Text), CInt(Me.hTextBox.Text), bb)
+                    SavePhoto(Path.Combine(saveFolder, myimgsave), CInt(Me.wTextBox.Text), CInt(Me.hTextBox.Text), sourceImage)
                 End If
 
                 bmp.Dispose()
-                bb.Dispose()
+                sourceImage.Dispose()
                 Me.PB1.PerformStep()
                 Application.DoEvents()
             Next
@@ -185,10 +185,10 @@ Public Class Form1
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         On Error Resume Next
-        Dim a = MsgBox("Are you sure you want to quit? ", MsgBoxStyle.YesNo + MsgBoxStyle.Information, "Exit")
-        If a = MsgBoxResult.Yes Then
+        Dim answer = MsgBox("Are you sure you want to quit? ", MsgBoxStyle.YesNo + MsgBoxStyle.Information, "Exit")
+        If answer = MsgBoxResult.Yes Then
             Application.Exit()
-        ElseIf a = MsgBoxResult.No Then
+        ElseIf answer = MsgBoxResult.No Then
             Exit Sub
         Else
 
@@ -212,10 +212,10 @@ Public Class Form1
 
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
         On Error Resume Next
-        Dim a = MsgBox("Are you sure you want to quit? ", MsgBoxStyle.YesNo + MsgBoxStyle.Information, "Exit")
-        If a = MsgBoxResult.Yes Then
+        Dim answer = MsgBox("Are you sure you want to quit? ", MsgBoxStyle.YesNo + MsgBoxStyle.Information, "Exit")
+        If answer = MsgBoxResult.Yes Then
             Application.Exit()
-        ElseIf a = MsgBoxResult.No Then
+        ElseIf answer = MsgBoxResult.No Then
             Exit Sub
         Else
 
@@ -277,9 +277,9 @@ Public Class Form1
     ''' Same steps as the process button, reached from the File menu.
     ''' </summary>
     Private Sub ProcessImagesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProcessImagesToolStripMenuItem.Click
-        Dim aa As Integer = 0
-        Dim bb As Image
-        Dim myb As String = Me.locationLabel.Text
+        Dim i As Integer = 0
+        Dim sourceImage As Image
+        Dim saveFolder As String = Me.locationLabel.Text
         Me.PB1.Visible = True
         Me.PB1.Maximum = Me.ListBox1.Items.Count
         Me.PB1.Step = 1
@@ -293,25 +293,25 @@ Public Class Form1
 
         Try
 
-            If myb = "" Then
+            If saveFolder = "" Then
                 MsgBox("Please select location to save files", MsgBoxStyle.Critical)
                 Exit Sub
             End If
-            For aa = 0 To Me.ListBox1.Items.Count - 1
+            For i = 0 To Me.ListBox1.Items.Count - 1
                 Application.DoEvents()
                 Me.Activate()
                 Dim myimgsave As String = Nothing
-                Dim imgtoload As String = Me.ListBox1.Items.Item(aa)
+                Dim imgtoload As String = Me.ListBox1.Items.Item(i)
                 myimgsave = Path.GetFileName(imgtoload)
-                bb = Image.FromFile(imgtoload)
-                Dim myw As Integer = bb.Width
-                Dim myh As Integer = bb.Height
+                sourceImage = Image.FromFile(imgtoload)
+                Dim myw As Integer = sourceImage.Width
+                Dim myh As Integer = sourceImage.Height
 
                 Dim bmp As New Bitmap(myw, myh, Imaging.PixelFormat.Format24bppRgb)
                 bmp.SetResolution(72, 72)
 
                 Using g As Graphics = Graphics.FromImage(bmp)
-                    g.DrawImage(bb, 0, 0, myw, myh)
+                    g.DrawImage(sourceImage, 0, 0, myw, myh)
                     g.Clear(Color.White)
                     g.InterpolationMode = InterpolationMode.HighQualityBicubic
                     g.SmoothingMode = SmoothingMode.AntiAlias
@@ -322,13 +322,13 @@ Public Class Form1
                 End Using
                 Application.DoEvents()
                 If rsize = False Then
-                    SavePhoto(Path.Combine(myb, myimgsave), bb.Width, bb.Height, bb)
+                    SavePhoto(Path.Combine(saveFolder, myimgsave), sourceImage.Width, sourceImage.Height, sourceImage)
                 Else
-                    SavePhoto(Path.Combine(myb, myimgsave), CInt(Me.wTextBox.Text), CInt(Me.hTextBox.Text), bb)
+                    SavePhoto(Path.Combine(saveFolder, myimgsave), CInt(Me.wTextBox.Text), CInt(Me.hTextBox.Text), sourceImage)
                 End If
 
                 bmp.Dispose()
-                bb.Dispose()
+                sourceImage.Dispose()
                 Me.PB1.PerformStep()
                 Application.DoEvents()
             Next
